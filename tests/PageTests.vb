@@ -24,6 +24,8 @@ Public Class BrowserFixture
             Driver.FindElement(By.Id("UserName")).SendKeys("u1")
             Driver.FindElement(By.Id("PatientNo")).SendKeys("P100")
             Driver.FindElement(By.Id("SignIn")).Click()
+            Dim wait As New WebDriverWait(Driver, TimeSpan.FromSeconds(20))
+            wait.Until(Function(d) d.Url.Contains("/CRM/DoctorWiseProcedureCountReport.aspx"))
         End If
     End Sub
 
@@ -101,6 +103,28 @@ Public Class PageTests
         End If
         _browser.Driver.FindElement(By.Id("cmdPreview")).Click()
         Assert.EndsWith("/CRM/CrmPrint.aspx" & String.Format(query, Day(Today.AddMonths(-1)), Day(Today)), _browser.ReportUrl())
+    End Sub
+
+    <Fact>
+    Public Sub G_CalendarPicksTheReportDates()
+        _browser.Open("TaskSummary")
+        Dim wait As New WebDriverWait(_browser.Driver, TimeSpan.FromSeconds(10))
+        For Each pick In {({"img1", "1"}), ({"img2", "15"})}
+            _browser.Driver.FindElement(By.Id(pick(0))).Click()
+            wait.Until(Function(d) d.FindElement(By.XPath("//div[@id='ui-datepicker-div']//a[text()='" & pick(1) & "']"))).Click()
+        Next
+        Dim fromValue As String = "01/" & Today.AddMonths(-1).ToString("MM/yyyy", CultureInfo.InvariantCulture)
+        Dim toValue As String = "15/" & Today.ToString("MM/yyyy", CultureInfo.InvariantCulture)
+        Assert.Equal(fromValue, _browser.Field("txtFrom"))
+        Assert.Equal(toValue, _browser.Field("txtTo"))
+        Dim refused As String = "var e = new KeyboardEvent('keypress', {charCode: arguments[1], keyCode: arguments[1], cancelable: true});" &
+            " document.getElementById(arguments[0]).dispatchEvent(e); return e.defaultPrevented;"
+        Dim script As IJavaScriptExecutor = CType(_browser.Driver, IJavaScriptExecutor)
+        Assert.Equal(True, script.ExecuteScript(refused, "txtFrom", AscW("a"c)))
+        Assert.Equal(False, script.ExecuteScript(refused, "txtTo", AscW("/"c)))
+        Assert.Equal(False, script.ExecuteScript(refused, "txtTo", AscW("7"c)))
+        _browser.Driver.FindElement(By.Id("cmdPreview")).Click()
+        Assert.EndsWith("/CRM/CrmPrint.aspx?Page=TaskSummary&fdate=" & fromValue & "&tdate=" & toValue, _browser.ReportUrl())
     End Sub
 
     <Fact>
