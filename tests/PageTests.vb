@@ -109,9 +109,15 @@ Public Class PageTests
     Public Sub G_CalendarPicksTheReportDates()
         _browser.Open("TaskSummary")
         Dim wait As New WebDriverWait(_browser.Driver, TimeSpan.FromSeconds(10))
+        wait.IgnoreExceptionTypes(GetType(NoSuchElementException), GetType(StaleElementReferenceException))
         For Each pick In {({"img1", "1"}), ({"img2", "15"})}
+            ' The calendar fades out after a pick; the next one opens once it is gone.
+            wait.Until(Function(d) d.FindElements(By.Id("ui-datepicker-div")).All(Function(calendar) Not calendar.Displayed))
             _browser.Driver.FindElement(By.Id(pick(0))).Click()
-            wait.Until(Function(d) d.FindElement(By.XPath("//div[@id='ui-datepicker-div']//a[text()='" & pick(1) & "']"))).Click()
+            wait.Until(Function(d)
+                           Dim day As IWebElement = d.FindElement(By.XPath("//div[@id='ui-datepicker-div']//a[text()='" & pick(1) & "']"))
+                           Return If(day.Displayed, day, Nothing)
+                       End Function).Click()
         Next
         Dim fromValue As String = "01/" & Today.AddMonths(-1).ToString("MM/yyyy", CultureInfo.InvariantCulture)
         Dim toValue As String = "15/" & Today.ToString("MM/yyyy", CultureInfo.InvariantCulture)
