@@ -139,4 +139,15 @@ Public Class PageTests
         Assert.Equal("MasterListLightBlue", page.TextBoxClass(4))
         Assert.Equal("MasterListBlue", page.TextBoxClass(7))
     End Sub
+
+    <Fact>
+    Public Sub DateStringKeepsSlashesInAnyCulture()
+        Dim culture As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        Try
+            Assert.Equal("05/03/2026", New GenFunction().GetDateString(New Date(2026, 3, 5), "dd/MM/yyyy"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
 End Class
