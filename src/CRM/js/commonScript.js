@@ -1,10 +1,9 @@
 // The CRM pages' own script; jQuery and jQuery UI load before it.
 
-// Opens a calendar on the box with the given id and puts the picked day in it in the given format,
-// such as 'ddmmyyyy' for dd/mm/yyyy.
+// Opens a calendar on the box with the given id and puts the picked day in it in the given format:
+// 'ddmmyyyy', the one the pages use, is dd/mm/yyyy (jQuery UI's 'dd/mm/yy').
 function NewCal(id, format) {
-    var dateFormat = format.replace('dd', 'dd/').replace('mm', 'mm/').replace('yyyy', 'yy').replace(/\/$/, '');
-    $('#' + id).datepicker({ dateFormat: dateFormat }).datepicker('show');
+    $('#' + id).datepicker({ dateFormat: { ddmmyyyy: 'dd/mm/yy' }[format] }).datepicker('show');
 }
 
 // Lets only digits and "/" (and keys that type nothing) through a key press.
