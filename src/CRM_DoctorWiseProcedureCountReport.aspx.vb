@@ -81,12 +81,12 @@ Partial Class CRM_DoctorWiseProcedureCountReport
         Dim strnewURL
         If Request("Page") = "TaskSummary" Then
             pageName = Request("Page")
-            strnewURL = "CrmPrint.aspx?Page=" & pageName & "&fdate=" & CStr(txtFrom.Value) & "&tdate=" & CStr(txtTo.Value)
+            strnewURL = "CrmPrint.aspx?Page=" & pageName & "&fdate=" & txtFrom.Value & "&tdate=" & txtTo.Value
         ElseIf Request("Page") = "CRMReport2" Then
-            strnewURL = "CrmPrint.aspx?Page=" & pageName & "&fdate=" & CStr(txtFrom.Value) & "&tdate=" & CStr(txtTo.Value)
+            strnewURL = "CrmPrint.aspx?Page=" & pageName & "&fdate=" & txtFrom.Value & "&tdate=" & txtTo.Value
         Else
             pageName = Request("Page")
-            strnewURL = "CrmPrint.aspx?Page=" & pageName & "&Pt_No=" & CStr(txtPatientNo.Value) & "&tdate=" & CStr(txtTo.Value) & "&fdate=" & CStr(txtFrom.Value)
+            strnewURL = "CrmPrint.aspx?Page=" & pageName & "&Pt_No=" & txtPatientNo.Value & "&tdate=" & txtTo.Value & "&fdate=" & txtFrom.Value
         End If
         ' The encoding escapes quotes and backslashes so typed values stay inside the
         ' single-quoted script string.
