@@ -1,7 +1,7 @@
 Option Explicit On
 
 ''' <summary>
-''' The report page's jobs, run through the site that ./test starts (SITE_URL) in headless Chromium.
+''' The report page, run through the site that ./test starts (SITE_URL) in headless Chromium.
 ''' </summary>
 Public Class BrowserFixture
     Implements IDisposable
@@ -25,7 +25,7 @@ Public Class BrowserFixture
             Driver.FindElement(By.Id("PatientNo")).SendKeys("P100")
             Driver.FindElement(By.Id("SignIn")).Click()
             Dim wait As New WebDriverWait(Driver, TimeSpan.FromSeconds(20))
-            wait.Until(Function(d) d.Url.Contains("/CRM/DoctorWiseProcedureCountReport.aspx"))
+            wait.Until(Function(d) Not d.Url.Contains("/Login.aspx"))
         End If
     End Sub
 
@@ -58,7 +58,7 @@ Public Class PageTests
     End Function
 
     <Fact>
-    Public Sub A_NoSessionGoesToSignInAndBack()
+    Public Sub NoSessionGoesToSignInAndBack()
         _browser.Driver.Manage().Cookies.DeleteAllCookies()
         _browser.Driver.Navigate().GoToUrl(_browser.Site & "/CRM/DoctorWiseProcedureCountReport.aspx?Page=DoctorWise")
         Assert.Contains("/Login.aspx", _browser.Driver.Url)
@@ -67,7 +67,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub B_PatientFormShowsPatientAndLastMonth()
+    Public Sub PatientFormShowsPatientAndLastMonth()
         _browser.Open("DoctorWise")
         Assert.Equal("P100", _browser.Field("txtPatientNo"))
         Assert.Equal(Day(Today.AddMonths(-1)), _browser.Field("txtFrom"))
@@ -75,7 +75,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub C_TaskSummaryHasTitleAndNoPatientRow()
+    Public Sub TaskSummaryHasTitleAndNoPatientRow()
         _browser.Open("TaskSummary")
         Assert.Equal("Task Summary", _browser.Driver.FindElement(By.Id("lblReportTitle")).Text)
         Assert.False(_browser.Driver.FindElement(By.Id("trPatid")).Displayed)
@@ -84,7 +84,7 @@ Public Class PageTests
     <Theory>
     <InlineData("DailyTasks")>
     <InlineData("StatusWiseTasks")>
-    Public Sub D_TaskReportsGoStraightToViewer(ByVal page As String)
+    Public Sub TaskReportsGoStraightToViewer(ByVal page As String)
         _browser.Open(page)
         Assert.EndsWith("/CRM/CrmPrint.aspx?Page=" & page, _browser.ReportUrl())
     End Sub
@@ -94,7 +94,7 @@ Public Class PageTests
     <InlineData("DoctorWise", "P1'00", "?Page=DoctorWise&Pt_No=P1%2700&tdate={1}&fdate={0}")>
     <InlineData("TaskSummary", Nothing, "?Page=TaskSummary&fdate={0}&tdate={1}")>
     <InlineData("CRMReport2", Nothing, "?Page=CRMReport2&fdate={0}&tdate={1}")>
-    Public Sub E_PreviewOpensReportWithItsParameters(ByVal page As String, ByVal patient As String, ByVal query As String)
+    Public Sub PreviewOpensReportWithItsParameters(ByVal page As String, ByVal patient As String, ByVal query As String)
         _browser.Open(page)
         If patient IsNot Nothing Then
             Dim box As IWebElement = _browser.Driver.FindElement(By.Id("txtPatientNo"))
@@ -106,7 +106,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub G_CalendarPicksTheReportDates()
+    Public Sub CalendarPicksTheReportDates()
         _browser.Open("TaskSummary")
         Dim wait As New WebDriverWait(_browser.Driver, TimeSpan.FromSeconds(10))
         wait.IgnoreExceptionTypes(GetType(NoSuchElementException), GetType(StaleElementReferenceException))
@@ -134,7 +134,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub F_RowStyleAlternatesByKey()
+    Public Sub RowStyleAlternatesByKey()
         Dim page As New CRM_DoctorWiseProcedureCountReport()
         Assert.Equal("MasterListLightBlue", page.TextBoxClass(4))
         Assert.Equal("MasterListBlue", page.TextBoxClass(7))
